@@ -62,7 +62,7 @@ Module ss_tools
             cmd_var = ""
         End If
 
-        If is_intro = False Then
+        If is_prefetch = False Then
             cmd_var += " -noprefetch"
         End If
 
@@ -459,14 +459,16 @@ Module ss_tools
             If My.Computer.FileSystem.DirectoryExists(cleanup) = True Then
                 For Each stFile As String In My.Computer.FileSystem.GetFiles(cleanup, FileIO.SearchOption.SearchTopLevelOnly, "*.mdmp.log")
                     Try
-                        My.Computer.FileSystem.DeleteFile(stFile, FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.DeletePermanently)
+                        ' The four-argument form: Mono's three-argument form deletes nothing and throws.
+                        My.Computer.FileSystem.DeleteFile(stFile, FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.DeletePermanently, FileIO.UICancelOption.ThrowException)
                     Catch ex As Exception
                         ss_error_msg(ex.Message)
                     End Try
                 Next
                 For Each stFile As String In My.Computer.FileSystem.GetFiles(cleanup, FileIO.SearchOption.SearchTopLevelOnly, "*.mdmp")
                     Try
-                        My.Computer.FileSystem.DeleteFile(stFile, FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.DeletePermanently)
+                        ' The four-argument form: Mono's three-argument form deletes nothing and throws.
+                        My.Computer.FileSystem.DeleteFile(stFile, FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.DeletePermanently, FileIO.UICancelOption.ThrowException)
                     Catch ex As Exception
                         ss_error_msg(ex.Message)
                     End Try
@@ -538,6 +540,7 @@ Module ss_tools
                 If proc.HasExited Then
                     ss_status_text("FOV Set to " & fovsize)
                     My.Computer.FileSystem.CopyFile(xrgame_ss, xrgame, True)
+                    fov_size = mode
                 End If
             Else
                 ss_error(0)

@@ -160,7 +160,8 @@ Public Class ssmain
             My.Computer.FileSystem.CurrentDirectory = ss_path
 
             If My.Computer.FileSystem.FileExists("XR_3DA.exe") Then
-                Dim myProcess As New System.Diagnostics.ProcessStartInfo("XR_3DA.exe")
+                ' The full path, because Mono looks for a bare file name on PATH, not in this folder.
+                Dim myProcess As New System.Diagnostics.ProcessStartInfo(System.IO.Path.GetFullPath("XR_3DA.exe"))
                 ' The four parts are joined with no separator, so each cmd_var must bring its own
                 ' spacing.
                 myProcess.Arguments = ss_tools.cmd_var1() + ss_tools.cmd_var2() + ss_tools.cmd_var3() + ss_tools.cmd_var4()

@@ -1,0 +1,1 @@
+// Stand-in for the shader file common_dx9.h.

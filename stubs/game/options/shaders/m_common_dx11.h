@@ -1,0 +1,1 @@
+// Stand-in for the shader file m_common_dx11.h.
