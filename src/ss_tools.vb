@@ -457,9 +457,9 @@ Module ss_tools
         If is_clean = True Then
             Dim cleanup As String = Path.GetFullPath("_appdata_//logs")
             If My.Computer.FileSystem.DirectoryExists(cleanup) = True Then
+                ' DeleteFile takes four arguments: Mono's three-argument form deletes nothing and throws.
                 For Each stFile As String In My.Computer.FileSystem.GetFiles(cleanup, FileIO.SearchOption.SearchTopLevelOnly, "*.mdmp.log")
                     Try
-                        ' The four-argument form: Mono's three-argument form deletes nothing and throws.
                         My.Computer.FileSystem.DeleteFile(stFile, FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.DeletePermanently, FileIO.UICancelOption.ThrowException)
                     Catch ex As Exception
                         ss_error_msg(ex.Message)
@@ -467,7 +467,6 @@ Module ss_tools
                 Next
                 For Each stFile As String In My.Computer.FileSystem.GetFiles(cleanup, FileIO.SearchOption.SearchTopLevelOnly, "*.mdmp")
                     Try
-                        ' The four-argument form: Mono's three-argument form deletes nothing and throws.
                         My.Computer.FileSystem.DeleteFile(stFile, FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.DeletePermanently, FileIO.UICancelOption.ThrowException)
                     Catch ex As Exception
                         ss_error_msg(ex.Message)
