@@ -1,6 +1,3 @@
-Imports System.Reflection
-Imports STALKERSOUP
-
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 ''' <summary>

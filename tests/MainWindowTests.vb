@@ -1,5 +1,3 @@
-Imports STALKERSOUP
-
 ''' <summary>One test a job of the main window, through its menu items.</summary>
 Public Class MainWindowTests
     Inherits Game

@@ -1,5 +1,3 @@
-Imports STALKERSOUP
-
 ''' <summary>The rules the jobs rest on: the launch switches, the settings file and the error messages.</summary>
 Public Class RulesTests
     Inherits Game

@@ -1,8 +1,6 @@
 ' Stand-in for XR_3DA.exe, the game engine, which cannot be had here: it writes the folder it runs
 ' in and the arguments it got to standard output, appends the arguments as one line to launch.log
 ' in that folder, and exits.
-Imports System.IO
-
 Module XR_3DA
     Sub Main(args As String())
         Dim line As String = String.Join(" ", args)

@@ -1,8 +1,6 @@
 ' Stand-in for patch2.exe, the FOV patcher: called as "patch2.exe file $offset $byte" (both in hex
 ' after "$"), it writes that byte at that offset of that file and exits; a file shorter than the
 ' offset is extended.
-Imports System.IO
-
 Module patch2
     Sub Main(args As String())
         Dim offset As Long = Convert.ToInt64(args(1).TrimStart("$"c), 16)
