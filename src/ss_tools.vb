@@ -530,9 +530,11 @@ Module ss_tools
                 si.RedirectStandardOutput = True
                 si.WindowStyle = ProcessWindowStyle.Hidden
                 si.UseShellExecute = False
-                Process.Start(si)
                 Dim proc As Process = Process.Start(si)
                 Dim result As StreamReader = proc.StandardOutput
+                ' The output is read to its end in the background, so a patcher that writes more
+                ' than the pipe holds is not blocked; the reader is closed once it is read.
+                result.ReadToEndAsync().ContinueWith(Sub(read) result.Dispose())
                 ' The wait is capped at 2000 ms; if the patcher is still running, no status is
                 ' shown and xrgame.dll is left as it was.
                 proc.WaitForExit(2000)
@@ -541,6 +543,7 @@ Module ss_tools
                     My.Computer.FileSystem.CopyFile(xrgame_ss, xrgame, True)
                     fov_size = mode
                 End If
+                proc.Dispose()
             Else
                 ss_error(0)
             End If

@@ -353,12 +353,16 @@ Public Class ssmain
 
                 Dim p As System.Diagnostics.Process = System.Diagnostics.Process.Start(myProcess)
                 Dim sr As System.IO.StreamReader = p.StandardOutput
+                ' The output is read to its end in the background, so an updater that writes more
+                ' than the pipe holds is not blocked; the reader is closed once it is read.
+                sr.ReadToEndAsync().ContinueWith(Sub(read) sr.Dispose())
 
                 ' Blocks the UI thread for at most 2000 ms. An updater still running after that is
                 ' left running.
                 p.WaitForExit(2000)
                 If (p.HasExited) Then
                 End If
+                p.Dispose()
 
             Else
                 ' Code 3 reports that updateSS.exe was not found.

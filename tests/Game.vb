@@ -45,6 +45,12 @@ Public MustInherit Class Game
         Next
     End Sub
 
+    ''' <summary>Puts a shell script under Root in the place of a program that the launcher starts.</summary>
+    Protected Sub Script(name As String, body As String)
+        File.WriteAllText(Path.Combine(Root, name), "#!/bin/sh" & vbLf & body & vbLf)
+        Process.Start("chmod", "+x " & Path.Combine(Root, name)).WaitForExit()
+    End Sub
+
     Protected Function InGame(name As String) As String
         Return File.ReadAllText(Path.Combine(Root, name))
     End Function

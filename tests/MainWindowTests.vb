@@ -105,6 +105,11 @@ Public Class MainWindowTests
             Assert.Equal(bytes(index), File.ReadAllBytes(Path.Combine(Root, "bin", "xrgame.dll"))(&H53C59A))
             Assert.Equal("FOV Set to " & sizes(index), main.ToolStripStatusLabel1.Text)
         Next
+        ' A patcher that writes more than its output pipe holds is started once and ends within the wait.
+        Script("bin/patch2.exe", "echo ran >> patch.log; head -c 100000 /dev/zero")
+        Click(main.ToolStripMenuItem3)
+        Assert.Equal("FOV Set to 75", main.ToolStripStatusLabel1.Text)
+        Assert.Equal({"ran"}, File.ReadAllLines(Path.Combine(Root, "bin", "patch.log")))
         Click(main.DX11ToolStripMenuItem, main.ToolStripMenuItem3)
         Assert.Equal(&H96, File.ReadAllBytes(Path.Combine(Root, "bin_DX11", "xrgame.dll"))(&H53C59A))
         Assert.Empty(Errors)
@@ -136,6 +141,12 @@ Public Class MainWindowTests
         Click(main.AUTOUPDATERToolStripMenuItem)
         Assert.Equal("", Launched("."))
         Assert.Empty(Errors)
+
+        ' An updater that writes more than its output pipe holds still gets to its end.
+        File.Delete(Path.Combine(Root, "launch.log"))
+        Script("updateSS.exe", "head -c 100000 /dev/zero; echo updated > launch.log")
+        Click(main.AUTOUPDATERToolStripMenuItem)
+        Assert.Equal("updated", Launched("."))
     End Sub
 
     <Fact>
