@@ -126,7 +126,6 @@ Module ss_tools
             My.Computer.FileSystem.CreateDirectory("gamedata//shaders//r2//shared")
         End If
         Dim currentdir As String = Path.GetFullPath(My.Application.Info.DirectoryPath)
-        Dim targetdir As String = Path.GetFullPath("gamedata")
         ' launcher_path is set here and nowhere else in this module.
         launcher_path = Path.GetFullPath("tb3d")
         Dim fPermission As New FileIOPermission(FileIOPermissionAccess.Read, currentdir)
