@@ -360,8 +360,6 @@ Public Class ssmain
                 ' Blocks the UI thread for at most 2000 ms. An updater still running after that is
                 ' left running.
                 p.WaitForExit(2000)
-                If (p.HasExited) Then
-                End If
                 p.Dispose()
 
             Else
