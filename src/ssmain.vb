@@ -161,15 +161,15 @@ Public Class ssmain
 
             If My.Computer.FileSystem.FileExists("XR_3DA.exe") Then
                 ' The full path, because Mono looks for a bare file name on PATH, not in this folder.
-                Dim myProcess As New System.Diagnostics.ProcessStartInfo(System.IO.Path.GetFullPath("XR_3DA.exe"))
+                Dim startInfo As New System.Diagnostics.ProcessStartInfo(System.IO.Path.GetFullPath("XR_3DA.exe"))
                 ' The four parts are joined with no separator, so each cmd_var must bring its own
                 ' spacing.
-                myProcess.Arguments = ss_tools.cmd_var1() + ss_tools.cmd_var2() + ss_tools.cmd_var3() + ss_tools.cmd_var4()
-                myProcess.WindowStyle = ProcessWindowStyle.Hidden
-                myProcess.UseShellExecute = False
+                startInfo.Arguments = ss_tools.cmd_var1() + ss_tools.cmd_var2() + ss_tools.cmd_var3() + ss_tools.cmd_var4()
+                startInfo.WindowStyle = ProcessWindowStyle.Hidden
+                startInfo.UseShellExecute = False
                 ' Start returns at once. The launcher neither waits for the game nor keeps the
                 ' process handle.
-                System.Diagnostics.Process.Start(myProcess)
+                System.Diagnostics.Process.Start(startInfo)
             Else
                 ' Code 0 reports that XR_3DA.exe is missing from the chosen folder.
                 ss_tools.ss_error(0)
@@ -344,14 +344,14 @@ Public Class ssmain
             Dim updatePath As String = System.IO.Path.GetFullPath("updateSS.exe")
             If My.Computer.FileSystem.FileExists(updatePath) Then
 
-                Dim myProcess As New System.Diagnostics.ProcessStartInfo(updatePath)
-                myProcess.Arguments = ""
+                Dim startInfo As New System.Diagnostics.ProcessStartInfo(updatePath)
+                startInfo.Arguments = ""
                 ' Redirecting output requires UseShellExecute to be False.
-                myProcess.RedirectStandardOutput = True
-                myProcess.WindowStyle = ProcessWindowStyle.Hidden
-                myProcess.UseShellExecute = False
+                startInfo.RedirectStandardOutput = True
+                startInfo.WindowStyle = ProcessWindowStyle.Hidden
+                startInfo.UseShellExecute = False
 
-                Dim p As System.Diagnostics.Process = System.Diagnostics.Process.Start(myProcess)
+                Dim p As System.Diagnostics.Process = System.Diagnostics.Process.Start(startInfo)
                 Dim sr As System.IO.StreamReader = p.StandardOutput
                 ' The output is read to its end in the background, so an updater that writes more
                 ' than the pipe holds is not blocked; the reader is closed once it is read.
