@@ -1,4 +1,4 @@
-''' <summary>One test a job of the main window, through its menu items.</summary>
+''' <summary>The main window's tasks, each through its menu items.</summary>
 Public Class MainWindowTests
     Inherits Game
 

@@ -1,4 +1,4 @@
-''' <summary>The rules the jobs rest on: the launch switches, the settings file and the error messages.</summary>
+''' <summary>The rules under the main window's tasks: the launch switches, the settings file and the error messages.</summary>
 Public Class RulesTests
     Inherits Game
 
