@@ -59,7 +59,8 @@ Public MustInherit Class Game
     Protected Function Launched(folder As String) As String
         Dim log As String = Path.Combine(Root, folder, "launch.log")
         For tries As Integer = 1 To 200
-            If File.Exists(log) AndAlso File.ReadAllText(log).EndsWith(Environment.NewLine) Then Return File.ReadAllText(log).TrimEnd()
+            Dim text As String = If(File.Exists(log), File.ReadAllText(log), "")
+            If text.EndsWith(Environment.NewLine) Then Return text.TrimEnd()
             Threading.Thread.Sleep(100)
         Next
         Return Nothing
